@@ -94,6 +94,10 @@ Public Class frmCreateString
         Call SaveFile()
     End Sub
 
+    Private Sub mnuFileExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFileExit.Click
+        Me.Close()
+    End Sub
+
     ' ================================
     ' FUNCTION: LoadFile
     ' ================================
@@ -141,7 +145,7 @@ Public Class frmCreateString
             'Establish options for the Save dialog. 
             .DefaultExt = "txt"
             .Filter = "Text files|*.txt|All files|*.*"
-            .Title = "Load text file"
+            .Title = "Save text file"
             dlgResult = .ShowDialog()
             If dlgResult = DialogResult.Cancel Then
                 .Dispose()
@@ -179,8 +183,8 @@ Public Class frmCreateString
     ' FUNCTION: PasteText
     ' ================================
     Private Sub PasteText()
-        ' Only plain text is taken. Any other clipboard content leaves the box unchanged.
-        If Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then
+        ' Only plain text is taken. Any other clipboard content, or none at all, leaves the box unchanged.
+        If Clipboard.GetDataObject IsNot Nothing AndAlso Clipboard.GetDataObject.GetDataPresent(DataFormats.Text) Then
             rtfText.Text = CType(Clipboard.GetDataObject.GetData(DataFormats.Text), String)
         End If
 
