@@ -57,12 +57,8 @@ Public Class FormTests
 
             aForm.btnUndo.PerformClick()
             Assert.Equal(strText, aForm.rtfText.Text)
-        End Using
-    End Sub
 
-    <Fact>
-    Public Sub ConvertWithEmptyNameFallsBackToStrText()
-        Using aForm As frmCreateString = StartedForm()
+            ' An empty name falls back to strText.
             aForm.rtfText.Text = "a"
             aForm.txtName.Text = ""
             aForm.mnuEditConvert.PerformClick()
