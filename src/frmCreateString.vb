@@ -244,9 +244,8 @@ Public Class frmCreateString
     ' FUNCTION: UndoText
     ' ================================
     Private Sub UndoText()
-        ' Before any conversion _strText has never been assigned, so this does not restore earlier
-        ' text.
-        rtfText.Text = _strText
+        ' Before any conversion _strText has never been assigned, so the text is left as it is.
+        If _strText IsNot Nothing Then rtfText.Text = _strText
     End Sub
 
     ' ================================
