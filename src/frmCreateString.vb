@@ -20,16 +20,16 @@ Public Class frmCreateString
 
         ' Chr(34) wraps the button names in double quotes in the instruction text.
         Dim strInv As String = CStr(Chr(34))
-        Dim strInructions As String
+        Dim strInstructions As String
 
-        strInructions = strInructions & "1. Enter the name of VB string variable." & vbNewLine
-        strInructions = strInructions & "2. Type or paste string here." & vbNewLine
-        strInructions = strInructions & "3. Click " & strInv & "Convert" & strInv & " button." & vbNewLine
-        strInructions = strInructions & "4. Click " & strInv & "Copy" & strInv & " button to copy string to clipboard." & vbNewLine
-        strInructions = strInructions & vbNewLine
-        strInructions = strInructions & "© Sample Author, 2006" & vbNewLine
+        strInstructions = strInstructions & "1. Enter the name of VB string variable." & vbNewLine
+        strInstructions = strInstructions & "2. Type or paste string here." & vbNewLine
+        strInstructions = strInstructions & "3. Click " & strInv & "Convert" & strInv & " button." & vbNewLine
+        strInstructions = strInstructions & "4. Click " & strInv & "Copy" & strInv & " button to copy string to clipboard." & vbNewLine
+        strInstructions = strInstructions & vbNewLine
+        strInstructions = strInstructions & "© Sample Author, 2006" & vbNewLine
 
-        rtfText.Text = strInructions
+        rtfText.Text = strInstructions
         txtName.Text = "strText"
 
         Call LoadFormSetting(Me)
