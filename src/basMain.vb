@@ -20,7 +20,7 @@ Module basMain
     Public Sub SaveFormSettings(ByVal aForm As Form)
         With aForm
             'Save the state of the form
-            SaveSetting(_strApplicationName, .Name(), "WindowState", CType(.WindowState, FormWindowState).ToString())
+            SaveSetting(_strApplicationName, .Name(), "WindowState", .WindowState.ToString())
             'Save the size and location if in normal mode
             If aForm.WindowState = FormWindowState.Normal Then
                 SaveSetting(_strApplicationName, .Name(), "Width", .Width.ToString())
@@ -32,7 +32,7 @@ Module basMain
     End Sub
 
     Public Sub LoadFormSetting(ByVal aForm As Form)
-        Dim strBuff As String, strTemp As String
+        Dim strBuff As String
 
         With aForm
             'Load the last window state
@@ -40,8 +40,7 @@ Module basMain
             ' An empty value means nothing was saved yet; an unrecognized value leaves the state
             ' unchanged.
             If strBuff <> "" Then
-                strTemp = strBuff
-                Select Case strTemp
+                Select Case strBuff
                     Case "Normal"
                         aForm.WindowState = FormWindowState.Normal
 
