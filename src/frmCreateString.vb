@@ -211,9 +211,9 @@ Public Class frmCreateString
 
         ' Splitting on line feeds alone means a trailing line feed yields a final empty element,
         ' for example "a" & LF & "b" & LF gives three elements.
-        strTextLines = Split(_strText, CStr(Chr(10)), -1)
+        strTextLines = Split(_strText, vbLf, -1)
 
-        If _strText.EndsWith(CStr(Chr(10))) Then
+        If _strText.EndsWith(vbLf) Then
             intLines = UBound(strTextLines) - 1
         Else
             intLines = UBound(strTextLines)
